@@ -11,6 +11,9 @@ Public Class UserControl1
         If PPfirst = 0 Then
             OpenFileDialog1.ShowDialog()
             AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
+            For Each fileName As String In OpenFileDialog1.FileNames.Skip(1)
+                AxWindowsMediaPlayer1.currentPlaylist.appendItem(AxWindowsMediaPlayer1.newMedia(fileName))
+            Next
             PP.Image = My.Resources.pause
             PPfirst = 1
             AxWindowsMediaPlayer1.Ctlcontrols.play()

@@ -62,6 +62,19 @@ Public Class UserControl1Tests
     End Sub
 
     <Fact>
+    Public Sub NextAndBackMoveThroughThePickedSongs()
+        Dim songs As String() = ClickPlayAndPick("one.mp3", "two.mp3", "three.mp3")
+        Dim player = control.AxWindowsMediaPlayer1
+        For Each expected As Integer In {1, 2, 0}
+            ClickOn(control.Next_btn)
+            Assert.Equal(songs(expected), player.currentMedia.sourceURL)
+        Next
+        ClickOn(control.back_btn)
+        Assert.Equal(songs(2), player.currentMedia.sourceURL)
+        Assert.Equal(3, player.playState)
+    End Sub
+
+    <Fact>
     Public Sub VolumeButtonsMoveItBy30()
         Dim settings = control.AxWindowsMediaPlayer1.settings
         Dim before As Integer = settings.volume

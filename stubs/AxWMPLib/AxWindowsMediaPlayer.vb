@@ -5,10 +5,10 @@ Public Class AxWindowsMediaPlayer
     Inherits System.Windows.Forms.Control
     Implements System.ComponentModel.ISupportInitialize
 
-    Friend ReadOnly items As New List(Of Media)
     Friend currentIndex As Integer
 
     Public Property OcxState As System.Windows.Forms.AxHost.State
+    Public Property currentPlaylist As New Playlist()
     Public ReadOnly Property Ctlcontrols As New PlayerControls(Me)
     Public ReadOnly Property settings As New PlayerSettings()
     ' 1 stopped, 2 paused, 3 playing
@@ -17,8 +17,8 @@ Public Class AxWindowsMediaPlayer
     ' The current playlist becomes this one item ("" empties it).
     Public WriteOnly Property URL As String
         Set(ByVal value As String)
-            items.Clear()
-            If value <> "" Then items.Add(New Media With {.sourceURL = value})
+            currentPlaylist = New Playlist()
+            If value <> "" Then currentPlaylist.appendItem(newMedia(value))
             currentIndex = 0
             playState = 1
         End Set
@@ -26,9 +26,13 @@ Public Class AxWindowsMediaPlayer
 
     Public ReadOnly Property currentMedia As Media
         Get
-            Return If(currentIndex < items.Count, items(currentIndex), Nothing)
+            Return If(currentIndex < currentPlaylist.items.Count, currentPlaylist.items(currentIndex), Nothing)
         End Get
     End Property
+
+    Public Function newMedia(ByVal url As String) As Media
+        Return New Media With {.sourceURL = url}
+    End Function
 
     Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
     End Sub
@@ -39,6 +43,14 @@ End Class
 
 Public Class Media
     Public Property sourceURL As String
+End Class
+
+Public Class Playlist
+    Friend ReadOnly items As New List(Of Media)
+
+    Public Sub appendItem(ByVal item As Media)
+        items.Add(item)
+    End Sub
 End Class
 
 Public Class PlayerControls
@@ -70,7 +82,7 @@ Public Class PlayerControls
 
     ' From the last item to the first and back; a player that was playing plays the new current item.
     Private Sub MoveBy(ByVal steps As Integer)
-        Dim count As Integer = player.items.Count
+        Dim count As Integer = player.currentPlaylist.items.Count
         If count = 0 Then Return
         player.currentIndex = (player.currentIndex + steps + count) Mod count
         If player.playState = 3 Then play()
