@@ -1,4 +1,4 @@
-' 在窗体中像用户一样点击 UserControl1 的图片按钮。
+' Clicks UserControl1's picture boxes in a form, as a user does.
 Public Class UserControl1Tests
     Implements IDisposable
 
