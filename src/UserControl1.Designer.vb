@@ -100,7 +100,7 @@ Partial Class UserControl1
         'OpenFileDialog1
         '
         Me.OpenFileDialog1.Filter = "MP3|*.mp3|WMA|*.wma|All Files|*.*"
-        Me.OpenFileDialog1.InitialDirectory = "Libraries\Music"
+        Me.OpenFileDialog1.InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyMusic)
         Me.OpenFileDialog1.Multiselect = True
         '
         'UserControl1

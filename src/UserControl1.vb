@@ -9,7 +9,7 @@ Public Class UserControl1
     Dim PPClickTime As Integer = 0
     Private Sub PP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PP.Click
         If PPfirst = 0 Then
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
             For Each fileName As String In OpenFileDialog1.FileNames.Skip(1)
                 AxWindowsMediaPlayer1.currentPlaylist.appendItem(AxWindowsMediaPlayer1.newMedia(fileName))

@@ -55,10 +55,13 @@ Public Class UserControl1Tests
     End Sub
 
     <Fact>
-    Public Sub CancellingTheDialogPlaysNothing()
+    Public Sub CancellingTheDialogPlaysNothingAndTheNextClickOpensItAgain()
         ClickPlayAndPick()
         Assert.Null(control.AxWindowsMediaPlayer1.currentMedia)
         Assert.NotEqual(3, control.AxWindowsMediaPlayer1.playState)
+        Dim song As String = ClickPlayAndPick("song.mp3")(0)
+        Assert.Equal(song, control.AxWindowsMediaPlayer1.currentMedia.sourceURL)
+        Assert.Equal(3, control.AxWindowsMediaPlayer1.playState)
     End Sub
 
     <Fact>
