@@ -14,11 +14,11 @@ Public Class AxWindowsMediaPlayer
     ' 1 stopped, 2 paused, 3 playing
     Public Property playState As Integer
 
-    ' The current playlist becomes this one item ("" empties it).
+    ' The current playlist becomes this one item.
     Public WriteOnly Property URL As String
         Set(ByVal value As String)
             currentPlaylist = New Playlist()
-            If value <> "" Then currentPlaylist.appendItem(newMedia(value))
+            currentPlaylist.appendItem(newMedia(value))
             currentIndex = 0
             playState = 1
         End Set
