@@ -18,19 +18,17 @@ Public Class UserControl1
             PPfirst = 1
             AxWindowsMediaPlayer1.Ctlcontrols.play()
         End If
-        With Me
-            Select Case PPClickTime
-                Case 0
-                    PP.Image = My.Resources.pause
-                    PPClickTime = 1
-                    PPfirst = 1
-                    AxWindowsMediaPlayer1.Ctlcontrols.play()
-                Case 1
-                    PP.Image = My.Resources.play
-                    PPClickTime = 0
-                    AxWindowsMediaPlayer1.Ctlcontrols.pause()
-            End Select
-        End With
+        Select Case PPClickTime
+            Case 0
+                PP.Image = My.Resources.pause
+                PPClickTime = 1
+                PPfirst = 1
+                AxWindowsMediaPlayer1.Ctlcontrols.play()
+            Case 1
+                PP.Image = My.Resources.play
+                PPClickTime = 0
+                AxWindowsMediaPlayer1.Ctlcontrols.pause()
+        End Select
 
     End Sub
 
